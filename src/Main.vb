@@ -562,15 +562,15 @@ Public Class Main
         e.KeyChar = ChrW(0)
     End Sub
 
-    Private Sub cboModbus_Speed_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cboModbus_Speed_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboModbus_Speed.KeyPress
         e.KeyChar = ChrW(0)
     End Sub
 
-    Private Sub cboModbus_Data_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cboModbus_Data_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboModbus_Data.KeyPress
         e.KeyChar = ChrW(0)
     End Sub
 
-    Private Sub cboModbus_Parity_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub cboModbus_Parity_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cboModbus_Parity.KeyPress
         e.KeyChar = ChrW(0)
     End Sub
 
