@@ -118,10 +118,11 @@ Public Class Main
                 Case "Odd"
                     nParity = Parity.Odd
             End Select
-            Dim nStopBit As StopBits
+            ' SerialPort takes no StopBits.None, so "0" and text matching no case give one stop bit.
+            Dim nStopBit As StopBits = StopBits.One
             Select Case cboStop.Text
                 Case "0"
-                    nStopBit = StopBits.None
+                    nStopBit = StopBits.One
                 Case "1"
                     nStopBit = StopBits.One
                 Case "2"
