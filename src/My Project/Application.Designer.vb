@@ -4,7 +4,7 @@ Option Explicit On
 Namespace My
 
     ' The start: the compiler's own Sub Main (MyType WindowsForms) runs this application, which
-    ' opens Main as its main form.
+    ' opens Main as its main form. Main_FormClosing saves My.Settings itself.
     Partial Friend Class MyApplication
 
         <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
@@ -12,7 +12,7 @@ Namespace My
             MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
             Me.IsSingleInstance = False
             Me.EnableVisualStyles = True
-            Me.SaveMySettingsOnExit = True
+            Me.SaveMySettingsOnExit = False
             Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
         End Sub
 
