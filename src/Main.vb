@@ -100,7 +100,7 @@ Public Class Main
             If (cboCom.FindStringExact(cboCom.Text) < 0) Then
                 ' The port saved in My.Settings may no longer be attached. Only names present in
                 ' the enumerated list are accepted.
-                Dim ret As DialogResult = MessageBox.Show("沒有發現 " & cboCom.Text & " 通訊埠 !!", "開啟通訊埠", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                MessageBox.Show("沒有發現 " & cboCom.Text & " 通訊埠 !!", "開啟通訊埠", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Return
             End If
 
@@ -138,7 +138,7 @@ Public Class Main
             clearData()
             openStatus()
         Catch ex As Exception
-            Dim ret As DialogResult = MessageBox.Show(ex.Message, "開啟通訊埠", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "開啟通訊埠", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -155,7 +155,7 @@ Public Class Main
             ' Runs even when no port was open, so the buttons always return to the closed state.
             closeStatus()
         Catch ex As Exception
-            Dim ret As DialogResult = MessageBox.Show(ex.Message, "關閉通訊埠", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "關閉通訊埠", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -173,14 +173,14 @@ Public Class Main
             If Rs232.IsOpen() = False Then Rs232.Open()  '打开串口
             Dim rstr As String = Module1.SendStr("AT+RST" & ChrW(13) + Chr(10), 1000, 10)
             If (rstr = "OK" + ChrW(13) + Chr(10)) Then
-                Dim ret As DialogResult = MessageBox.Show("完成，模組請重新開機 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("完成，模組請重新開機 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf rstr = "" Then
-                Dim ret As DialogResult = MessageBox.Show("通訊愈時 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("通訊愈時 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                Dim ret As DialogResult = MessageBox.Show("通訊回應不正確 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("通訊回應不正確 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch Ex As Exception
-            Dim ret As DialogResult = MessageBox.Show(Ex.Message, "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Ex.Message, "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -198,13 +198,13 @@ Public Class Main
             If test = "OK" + ChrW(13) + Chr(10) Then
                 readData()
             ElseIf test = "" Then
-                Dim ret As DialogResult = MessageBox.Show("通訊愈時，請確認模組在設定模式下(SET按壓1秒) !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("通訊愈時，請確認模組在設定模式下(SET按壓1秒) !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                Dim ret As DialogResult = MessageBox.Show("通訊回應不正確 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("通訊回應不正確 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Catch Ex As Exception
-            Dim ret As DialogResult = MessageBox.Show(Ex.Message, "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(Ex.Message, "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -283,12 +283,12 @@ Public Class Main
                 txtTCP3.Text = arr_ResponseData2(19)
                 txtTCP4.Text = arr_ResponseData2(20)
 
-                Dim ret As DialogResult = MessageBox.Show("讀取完畢 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("讀取完畢 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
-                Dim ret As DialogResult = MessageBox.Show("通訊回應不正確 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("通訊回應不正確 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Else
-            Dim ret As DialogResult = MessageBox.Show("通訊愈時 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("通訊愈時 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
 
@@ -365,14 +365,14 @@ Public Class Main
             Dim frame As String = Module1.SendStr(strs, 1000, 10)
 
             If (frame = "OK" + ChrW(13) + Chr(10)) Then
-                Dim ret As DialogResult = MessageBox.Show("參數設定完成，模組請重新開機 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("參數設定完成，模組請重新開機 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf frame = "" Then
-                Dim ret As DialogResult = MessageBox.Show("通訊愈時 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("通訊愈時 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                Dim ret As DialogResult = MessageBox.Show("通訊回應不正確 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("通訊回應不正確 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
-            Dim ret As DialogResult = MessageBox.Show(ex.Message, "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show(ex.Message, "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -459,67 +459,67 @@ Public Class Main
     ' 必須欄位
     Private Function Field() As Boolean
         If txtIP.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【IP 位址】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【IP 位址】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtIP.Focus()
             Return False
         End If
 
         If txtMask.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【子網路遮罩】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【子網路遮罩】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtMask.Focus()
             Return False
         End If
 
         If txtGateway.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【預設閘道】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【預設閘道】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtGateway.Focus()
             Return False
         End If
 
         If txtHttp_Port.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【網頁通訊埠】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【網頁通訊埠】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtHttp_Port.Focus()
             Return False
         End If
 
         If cboModbus_Speed.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【傳輸速度】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【傳輸速度】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             cboModbus_Speed.Focus()
             Return False
         End If
 
         If cboModbus_Data.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【資料位元】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【資料位元】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             cboModbus_Data.Focus()
             Return False
         End If
 
         If cboModbus_Parity.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【同位元檢查】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【同位元檢查】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             cboModbus_Parity.Focus()
             Return False
         End If
 
         If txtTCP1.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port1】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【Modbus TCP Port1】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtTCP1.Focus()
             Return False
         End If
 
         If txtTCP2.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port2】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【Modbus TCP Port2】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtTCP2.Focus()
             Return False
         End If
 
         If txtTCP3.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port3】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【Modbus TCP Port3】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtTCP3.Focus()
             Return False
         End If
 
         If txtTCP4.Text = "" Then
-            Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port4】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MessageBox.Show("【Modbus TCP Port4】不可以空白 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             txtTCP4.Focus()
             Return False
         End If
@@ -583,7 +583,7 @@ Public Class Main
         Dim regex As New Regex("^(?:(?:25[0-5]|2[0-4]\d|[01]\d\d|\d?\d)(?(?=\.?\d)\.)){4}$") ' 驗證 IP 位址的正規表達式  
         If txtIP.Text <> "" Then
             If regex.IsMatch(txtIP.Text) = False Then
-                Dim ret As DialogResult = MessageBox.Show("【IP 位址】輸入格式不正確 !!", "IP 位址", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【IP 位址】輸入格式不正確 !!", "IP 位址", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -594,7 +594,7 @@ Public Class Main
         Dim regex As New Regex("^(?:(?:25[0-5]|2[0-4]\d|[01]\d\d|\d?\d)(?(?=\.?\d)\.)){4}$") ' 驗證 IP 位址的正規表達式  
         If txtMask.Text <> "" Then
             If regex.IsMatch(txtMask.Text) = False Then
-                Dim ret As DialogResult = MessageBox.Show("【子網路遮罩】輸入格式不正確 !!", "子網路遮罩", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【子網路遮罩】輸入格式不正確 !!", "子網路遮罩", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -603,7 +603,7 @@ Public Class Main
         Dim regex As New Regex("^(?:(?:25[0-5]|2[0-4]\d|[01]\d\d|\d?\d)(?(?=\.?\d)\.)){4}$") ' 驗證 IP 位址的正規表達式  
         If txtGateway.Text <> "" Then
             If regex.IsMatch(txtGateway.Text) = False Then
-                Dim ret As DialogResult = MessageBox.Show("【預設閘道】輸入格式不正確 !!", "預設閘道", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【預設閘道】輸入格式不正確 !!", "預設閘道", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -614,7 +614,7 @@ Public Class Main
             ' Val reads the leading digits, and the box takes at most 5 digit characters. So "0"
             ' or "70000" warn while "502" passes, and the value is kept either way.
             If CInt(Val(txtHttp_Port.Text)) < 1 Or CInt(Val(txtHttp_Port.Text)) > 65535 Then
-                Dim ret As DialogResult = MessageBox.Show("【網頁通訊埠】輸入範圍 1~65535 !!", "站號", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【網頁通訊埠】輸入範圍 1~65535 !!", "站號", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -634,7 +634,7 @@ Public Class Main
         If txtTCP1.Text <> "" Then
             ' Same 1 to 65535 rule as the web port. For example "65536" warns and "65535" passes.
             If CInt(Val(txtTCP1.Text)) < 1 Or CInt(Val(txtTCP1.Text)) > 65535 Then
-                Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port1】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【Modbus TCP Port1】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -650,7 +650,7 @@ Public Class Main
     Private Sub txtTCP2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTCP2.LostFocus
         If txtTCP2.Text <> "" Then
             If CInt(Val(txtTCP2.Text)) < 1 Or CInt(Val(txtTCP2.Text)) > 65535 Then
-                Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port2】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【Modbus TCP Port2】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -665,7 +665,7 @@ Public Class Main
     Private Sub txtTCP3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTCP3.LostFocus
         If txtTCP3.Text <> "" Then
             If CInt(Val(txtTCP3.Text)) < 1 Or CInt(Val(txtTCP3.Text)) > 65535 Then
-                Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port3】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【Modbus TCP Port3】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
@@ -680,7 +680,7 @@ Public Class Main
     Private Sub txtTCP4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTCP4.LostFocus
         If txtTCP4.Text <> "" Then
             If CInt(Val(txtTCP4.Text)) < 1 Or CInt(Val(txtTCP4.Text)) > 65535 Then
-                Dim ret As DialogResult = MessageBox.Show("【Modbus TCP Port4】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("【Modbus TCP Port4】輸入範圍 1~65535 !!", "Modbus TCP Port", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         End If
     End Sub
