@@ -171,8 +171,8 @@ Public Class Main
             ' The port may have been closed since btnRun opened it. The same SerialPort object is
             ' reopened with the settings it was built with.
             If Rs232.IsOpen() = False Then Rs232.Open()  '打开串口
-            Dim rstr As String = Module1.SendStr("AT+RST" & ChrW(13) + Chr(10), 1000, 10)
-            If (rstr = "OK" + ChrW(13) + Chr(10)) Then
+            Dim rstr As String = Module1.SendStr("AT+RST" & vbCrLf, 1000, 10)
+            If (rstr = "OK" + vbCrLf) Then
                 MessageBox.Show("完成，模組請重新開機 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf rstr = "" Then
                 MessageBox.Show("通訊愈時 !!", "恢復出廠預設值", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -194,8 +194,8 @@ Public Class Main
             clearData()   '清空ui
             ' The probe must answer first, so AT+LIST is only sent to a module that responds. The
             ' clearData call above means a failed read leaves no old values on screen.
-            Dim test As String = Module1.SendStr("AT" & ChrW(13) + Chr(10), 1000, 10)
-            If test = "OK" + ChrW(13) + Chr(10) Then
+            Dim test As String = Module1.SendStr("AT" & vbCrLf, 1000, 10)
+            If test = "OK" + vbCrLf Then
                 readData()
             ElseIf test = "" Then
                 MessageBox.Show("通訊愈時，請確認模組在設定模式下(SET按壓1秒) !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -210,9 +210,9 @@ Public Class Main
 
     ' 讀取資料
     Private Sub readData()
-        Dim rstr As String = Module1.SendStr("AT+LIST" & ChrW(13) + Chr(10), 1000, 10)
+        Dim rstr As String = Module1.SendStr("AT+LIST" & vbCrLf, 1000, 10)
         If rstr.Length > 0 Then
-            If (rstr.Substring(0, 4) = "OK" & ChrW(13) + Chr(10)) Then
+            If (rstr.Substring(0, 4) = "OK" & vbCrLf) Then
                 ' The reply is "OK" CR LF, then the comma list, then two trailing characters. So
                 ' the list starts at index 4 and is Length - 6 long. For a 40-character reply,
                 ' Substring(4, 34) is split.
@@ -302,7 +302,7 @@ Public Class Main
             If Field() = False Then Return
 
             ' 寫入
-            Dim strs As String = "AT+SET" + ChrW(13) + Chr(10)
+            Dim strs As String = "AT+SET" + vbCrLf
 
             strs = strs & txtWifi_ssid.Text & ","
             strs = strs & txtWifi_PW.Text & ","
@@ -360,11 +360,11 @@ Public Class Main
             strs = strs & txtTCP1.Text & ","
             strs = strs & txtTCP2.Text & ","
             strs = strs & txtTCP3.Text & ","
-            strs = strs & txtTCP4.Text & ChrW(13) + Chr(10)
+            strs = strs & txtTCP4.Text & vbCrLf
 
             Dim frame As String = Module1.SendStr(strs, 1000, 10)
 
-            If (frame = "OK" + ChrW(13) + Chr(10)) Then
+            If (frame = "OK" + vbCrLf) Then
                 MessageBox.Show("參數設定完成，模組請重新開機 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ElseIf frame = "" Then
                 MessageBox.Show("通訊愈時 !!", "設定參數", MessageBoxButtons.OK, MessageBoxIcon.Error)
