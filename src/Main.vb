@@ -144,7 +144,7 @@ Public Class Main
 
 
     ' 關閉串列埠
-    Private Sub btnStop_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
+    Private Sub btnStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStop.Click
         Try
             If Not Rs232 Is Nothing Then
                 If Rs232.IsOpen Then
@@ -162,9 +162,9 @@ Public Class Main
 
     ' 恢復出廠值
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
-        Dim drta As MsgBoxResult = MsgBox("模組將恢復出廠預設值 !!", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "恢復出廠值")
+        Dim answer As MsgBoxResult = MsgBox("模組將恢復出廠預設值 !!", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "恢復出廠值")
         ' Anything but Yes, including closing the box, cancels before any command is sent.
-        If drta <> MsgBoxResult.Yes Then
+        If answer <> MsgBoxResult.Yes Then
             Return
         End If
         Try
@@ -216,28 +216,28 @@ Public Class Main
                 ' The reply is "OK" CR LF, then the comma list, then two trailing characters. So
                 ' the list starts at index 4 and is Length - 6 long. For a 40-character reply,
                 ' Substring(4, 34) is split.
-                Dim arr_ResponseData2 = Split(rstr.Substring(4, rstr.Length - 6), ",")
-                txtWifi_ssid.Text = arr_ResponseData2(0)
-                txtWifi_PW.Text = arr_ResponseData2(1)
+                Dim arr_ResponseData = Split(rstr.Substring(4, rstr.Length - 6), ",")
+                txtWifi_ssid.Text = arr_ResponseData(0)
+                txtWifi_PW.Text = arr_ResponseData(1)
                 ' "1" and "0" convert to True and False. Setting Checked can raise CheckedChanged
                 ' and run dhcp() with the previous addresses. That event also does not fire when
                 ' the value is unchanged, so dhcp() is called again below once all six addresses
                 ' are stored.
-                chkDHCP.Checked = CBool(arr_ResponseData2(2)) ' 是否選擇自動取得ip
-                wifi_IP = arr_ResponseData2(3)
-                wifi_Gateway = arr_ResponseData2(4)
-                wifi_Mask = arr_ResponseData2(5)
-                net_IP = arr_ResponseData2(6)
-                net_Gateway = arr_ResponseData2(7)
-                net_Mask = arr_ResponseData2(8)
+                chkDHCP.Checked = CBool(arr_ResponseData(2)) ' 是否選擇自動取得ip
+                wifi_IP = arr_ResponseData(3)
+                wifi_Gateway = arr_ResponseData(4)
+                wifi_Mask = arr_ResponseData(5)
+                net_IP = arr_ResponseData(6)
+                net_Gateway = arr_ResponseData(7)
+                net_Mask = arr_ResponseData(8)
                 ' Must run after fields 3 to 8 are stored, since it copies one of the two address
                 ' sets into the text boxes.
                 dhcp() ' 依 dhcp 選項變更 ip、gateway、mask
-                txtHttp_Port.Text = arr_ResponseData2(9)
+                txtHttp_Port.Text = arr_ResponseData(9)
 
                 ' Fields 10, 15 and 16 are not used. Index 11 is the bus mode, and any value other
                 ' than "R" selects ASCII.
-                If arr_ResponseData2(11) = "R" Then
+                If arr_ResponseData(11) = "R" Then
                     rdoRTU.Checked = True
                     rdoASCII.Checked = False
                 Else
@@ -248,7 +248,7 @@ Public Class Main
                 ' Codes 1 to 8 follow the order of the cboModbus_Speed list and must match the
                 ' table in btnSET_Click. An unknown code leaves the box empty, as clearData left
                 ' it.
-                Select Case (arr_ResponseData2(12))
+                Select Case (arr_ResponseData(12))
                     Case "1"
                         cboModbus_Speed.Text = "1200"
                     Case "2"
@@ -266,8 +266,8 @@ Public Class Main
                     Case "8"
                         cboModbus_Speed.Text = "115200"
                 End Select
-                cboModbus_Data.Text = arr_ResponseData2(13)
-                Select Case (arr_ResponseData2(14))
+                cboModbus_Data.Text = arr_ResponseData(13)
+                Select Case (arr_ResponseData(14))
                     Case "n"
                         cboModbus_Parity.Text = "None"
                     Case "e"
@@ -278,10 +278,10 @@ Public Class Main
 
                 ' The ports sit at indexes 17 to 20, so the list needs at least 21 fields. Any
                 ' exception raised while parsing reaches the Catch in btnRead_Click.
-                txtTCP1.Text = arr_ResponseData2(17)
-                txtTCP2.Text = arr_ResponseData2(18)
-                txtTCP3.Text = arr_ResponseData2(19)
-                txtTCP4.Text = arr_ResponseData2(20)
+                txtTCP1.Text = arr_ResponseData(17)
+                txtTCP2.Text = arr_ResponseData(18)
+                txtTCP3.Text = arr_ResponseData(19)
+                txtTCP4.Text = arr_ResponseData(20)
 
                 MessageBox.Show("讀取完畢 !!", "讀取模組參數", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else
