@@ -1,6 +1,6 @@
 Imports GTW_MTCP_Modbus
 
-''' <summary>The window's own jobs: start, About, exit, and the input checks.</summary>
+''' <summary>The window's own tasks: start, About, exit, and the input checks.</summary>
 Public Class FormTests
 
     <Fact>

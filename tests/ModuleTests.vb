@@ -1,7 +1,7 @@
 Imports GTW_MTCP_Modbus
 
 ''' <summary>
-''' The serial jobs, through the real form on the module stand-in's line (stubs/line names it in
+''' The serial tasks, through the real form on the module stand-in's line (stubs/line names it in
 ''' GTW_MODULE_PORT).
 ''' </summary>
 Public Class ModuleTests
