@@ -17,7 +17,7 @@ Public Module Dialogs
     End Function
 
     ''' <summary>
-    ''' Runs action and returns the text of each message box it raised, answered with answer. An
+    ''' Runs action and returns the text of each message box it raised, answered with answerWith. An
     ''' About dialog is closed with its own button, and its title is returned.
     ''' </summary>
     Public Function Answer(action As Action, Optional answerWith As DialogResult = DialogResult.OK) As List(Of String)
